@@ -15,6 +15,36 @@ Public Class LicensesConfigFactory
 End Class
 
 ''' <summary>
+''' Builds the "licenses" section of the program's config into a Requests.
+''' </summary>
+Public Class LicensesConfigHandler
+    Implements System.Configuration.IConfigurationSectionHandler
+
+    Public Function Create(ByVal parent As Object, ByVal configContext As Object, ByVal section As System.Xml.XmlNode) As Object Implements System.Configuration.IConfigurationSectionHandler.Create
+        Dim serializer As New XmlSerializer(GetType(Requests))
+        Return serializer.Deserialize(New System.Xml.XmlNodeReader(section))
+    End Function
+
+End Class
+
+''' <summary>
+''' Binds the &lt;licenses&gt; section: one LicensesConfig for each &lt;feature&gt; element.
+''' </summary>
+<XmlRoot("licenses")> Public Class Requests
+    Private _features As LicensesConfig()
+
+    <XmlElement("feature")> Public Property Features() As LicensesConfig()
+        Get
+            Return _features
+        End Get
+        Set(ByVal Value As LicensesConfig())
+            _features = Value
+        End Set
+    End Property
+
+End Class
+
+''' <summary>
 ''' Binds a &lt;feature&gt; element whose attributes are named below. Renaming an attribute
 ''' breaks existing config files. Any attribute that is absent leaves its property Nothing.
 ''' </summary>
