@@ -29,7 +29,7 @@ Partial Public Class About
         End If
     End Sub
 
-    Private Sub linkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkHelpURL.LinkClicked
+    Private Sub linkHelpURL_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkHelpURL.LinkClicked
 
         linkHelpURL.LinkVisited = True
         System.Diagnostics.Process.Start(e.Link.LinkData)
