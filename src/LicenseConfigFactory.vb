@@ -6,9 +6,7 @@ Public Class LicensesConfigFactory
 
         ' Returns Nothing when no "licenses" section exists. If the section's handler yields
         ' something other than Requests, the cast throws InvalidCastException.
-        Dim s_config As Object = System.Configuration.ConfigurationSettings.GetConfig("licenses")
-
-        Return CType(s_config, Requests)
+        Return CType(System.Configuration.ConfigurationSettings.GetConfig("licenses"), Requests)
 
     End Function
 
